@@ -28,7 +28,7 @@ Public Class Updater
             End If
             If My.Computer.Network.IsAvailable Then ' check to see if your internet connection is present
                 Try
-                    My.Computer.Network.DownloadFile("http://updates.example/updversion.txt", Application.StartupPath + "\updversion.txt") 'download version file
+                    My.Computer.Network.DownloadFile(My.Settings.UpdateServer + "updversion.txt", Application.StartupPath + "\updversion.txt") 'download version file
                 Catch ex As Exception
                     MsgBox("Unable to access server-quite unlikely- but the server may be down")
                     Exit Sub
@@ -46,7 +46,7 @@ Public Class Updater
                         NotifyIcon1.ShowBalloonTip(300)
                         System.Threading.Thread.Sleep(3000)
                         Try
-                            My.Computer.Network.DownloadFile("http://updates.example/Updated.exe", Application.StartupPath + "\updated.exe") 'download the new version
+                            My.Computer.Network.DownloadFile(My.Settings.UpdateServer + "Updated.exe", Application.StartupPath + "\updated.exe") 'download the new version
                         Catch ex As Exception
                             MsgBox("An error occurred while downloading the file")
                             Me.Close()
@@ -54,7 +54,7 @@ Public Class Updater
                         End Try
                         ProgressBar1.Value = 50
                         My.Computer.FileSystem.DeleteFile(Application.StartupPath + "\Voice Recognition.exe") 'delete the old version
-                        My.Computer.FileSystem.RenameFile(Application.StartupPath + "\updated.exe", "Voice recognition.exe")
+                        My.Computer.FileSystem.RenameFile(Application.StartupPath + "\updated.exe", "Voice Recognition.exe")
                         ProgressBar1.Value = 98
                         NotifyIcon1.BalloonTipText = "Update successful"
                         NotifyIcon1.ShowBalloonTip(3000)

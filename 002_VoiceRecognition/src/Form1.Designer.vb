@@ -23,6 +23,7 @@ Partial Class Form1
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.KryptonButton1 = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.KryptonButton2 = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.SuspendLayout()
         '
         'KryptonButton1
@@ -33,11 +34,20 @@ Partial Class Form1
         Me.KryptonButton1.TabIndex = 0
         Me.KryptonButton1.Values.Text = "Text to speech"
         '
+        'KryptonButton2
+        '
+        Me.KryptonButton2.Location = New System.Drawing.Point(140, 12)
+        Me.KryptonButton2.Name = "KryptonButton2"
+        Me.KryptonButton2.Size = New System.Drawing.Size(120, 25)
+        Me.KryptonButton2.TabIndex = 1
+        Me.KryptonButton2.Values.Text = "Check for updates"
+        '
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(272, 85)
+        Me.ClientSize = New System.Drawing.Size(272, 49)
+        Me.Controls.Add(Me.KryptonButton2)
         Me.Controls.Add(Me.KryptonButton1)
         Me.MaximizeBox = False
         Me.Name = "Form1"
@@ -47,4 +57,5 @@ Partial Class Form1
 
     End Sub
     Friend WithEvents KryptonButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonButton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
 End Class
