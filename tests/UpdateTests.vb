@@ -138,6 +138,26 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub TheUpdateServerIsAskedOverAnEncryptedConnection()
+        Dim proxy As New TcpListener(IPAddress.Loopback, 0)
+        proxy.Start()
+        Dim asked = Tasks.Task.Run(Function()
+                                       Using client = proxy.AcceptTcpClient(), reader As New StreamReader(client.GetStream())
+                                           Return reader.ReadLine()
+                                       End Using
+                                   End Function)
+        Dim direct As IWebProxy = WebRequest.DefaultWebProxy
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", CType(proxy.LocalEndpoint, IPEndPoint).Port)
+        Global.Updater.My.MySettings.Default.Reload()
+        LayInstalled()
+        RunUpdater(DialogResult.OK)
+        WebRequest.DefaultWebProxy = direct
+        proxy.Stop()
+
+        Assert.StartsWith("CONNECT updates.example:443 ", asked.Result)
+    End Sub
+
+    <Fact>
     Public Sub NewerVersionNoReplacesNothingAndCloses()
         LayInstalled()
         Serve("9.9.9.9", Path.Combine(here, "Voice Recognition.exe"))

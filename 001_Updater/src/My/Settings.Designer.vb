@@ -46,7 +46,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://updates.example/")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://updates.example/")> _
         Public ReadOnly Property UpdateServer() As String
             Get
                 Return CType(Me("UpdateServer"), String)
