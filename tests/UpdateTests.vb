@@ -6,7 +6,7 @@ Imports System.Threading
 Imports Xunit
 Imports VoiceRecognition = Voice_Recognition.My.MyProject
 
-''' <summary>Jobs 4 to 8: Check for updates in the main window, and the Updater against the stand-in
+''' <summary>Check for updates in the main window, and the Updater against the stand-in
 ''' update server on 127.0.0.1. The programs work in Application.StartupPath, the test host's folder:
 ''' each test removes what it lays there, and ends what it starts.</summary>
 Public Class UpdateTests

@@ -3,7 +3,8 @@ Imports Voice_Recognition
 Imports Voice_Recognition.My
 Imports Xunit
 
-''' <summary>Jobs 1 to 3, through the default instances of the forms as the program joins them.</summary>
+''' <summary>The name prompt, the greeting and text to speech, through the default instances of the
+''' forms as the program joins them.</summary>
 Public Class VoiceRecognitionTests
     Implements IDisposable
 
